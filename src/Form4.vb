@@ -13,6 +13,7 @@ Public Class Form4
             Form1.FormSkin1.Invalidate()
             Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Connect failed")
         End Try
     End Sub
 End Class

@@ -39,6 +39,8 @@ Public Class RotatorTests
     Public Sub ConnectRefusedKeepsDialogOpen()
         Dim dialog As Form4 = Start()
         Dim header As String = Main.FormSkin1.Text
+        Dim timer As New Timer With {.Enabled = True}
+        AddHandler timer.Tick, Sub() Application.OpenForms(2).Close()
         Raise(dialog.FlatButton1, "OnClick", EventArgs.Empty)
         dialog.ListBoxDev.items = {"Rotator (Z9)"}
         dialog.ListBoxDev.SelectedIndex = 0
