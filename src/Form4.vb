@@ -9,7 +9,7 @@ Public Class Form4
             Form1.connect_to_device()
             ' The third entry in the list gets port 46002.
             Form1.udp_port = 46000 + ListBoxDev.SelectedIndex
-            Form1.FormSkin1.Text = "   Pegasus Astro - Falcon Rotator ->" + Form1.serialnum + " - ID:" & Convert.ToInt16(ListBoxDev.SelectedIndex) + 1
+            Form1.FormSkin1.Text = "   Pegasus Astro - Falcon Rotator ->" + Form1.serialnum + " - ID:" & ListBoxDev.SelectedIndex + 1
             Form1.FormSkin1.Invalidate()
             Close()
         Catch ex As Exception
